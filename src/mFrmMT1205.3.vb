@@ -427,7 +427,7 @@ Partial Public Class mFrmMT1205
 
     End Sub
 
-    Private Sub txt税番号３_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt税番号３_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt税番号３.LostFocus
 
         lbl税番号名称３.Text = FncTAX名称_Get(txt税番号３.Text)
 

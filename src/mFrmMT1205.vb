@@ -55,7 +55,7 @@ Partial Public Class mFrmMT1205
   Private mintMax_項目 As Integer = 34
   Public mudtItemNM(mintMax_項目) As String
 
-  Private mstr画面定義_File As String = "\INI\MT1205_部門ﾏｽﾀﾒﾝﾃ.xml"
+  Private mstr画面定義_File As String = "/INI/MT1205_部門ﾏｽﾀﾒﾝﾃ.xml"
   Private mstrXml画面定義_File As String
 
   ''' <summary>
