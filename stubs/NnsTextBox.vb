@@ -104,12 +104,17 @@ Namespace NnsTextBox
                     mErrBoxes.Add(Me)
                     mToolTip.Show(NnsMsg, Me, 0, Height, 3000)
                     Beep()
-                    Focus()
+                    BeginInvoke(New MethodInvoker(AddressOf subFocus_Back))
                 Else
                     mErrBoxes.Remove(Me)
                 End If
             End If
             MyBase.OnLostFocus(e)
+        End Sub
+
+        ''' <summary>Once the focus has moved on, takes it back to the box in error.</summary>
+        Private Sub subFocus_Back()
+            Focus()
         End Sub
 
         ''' <summary>Takes the default into an empty box, checks the range or date and formats a good value.</summary>

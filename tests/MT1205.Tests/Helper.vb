@@ -182,10 +182,13 @@ Module Helper
         If keyList.Contains(Keys.ShiftKey) Then subMessage(WM_KEYUP, Keys.ShiftKey)
     End Sub
 
-    ''' <summary>Types characters into the focused control.</summary>
+    ''' <summary>Types characters into the focused control: key down, the character, key up.</summary>
     Public Sub subType(ByVal strText As String)
         For Each chr As Char In strText
+            Dim intKey As Integer = If(Char.IsLetterOrDigit(chr) AndAlso AscW(chr) < 128, AscW(Char.ToUpper(chr)), Keys.ProcessKey)
+            subMessage(WM_KEYDOWN, intKey)
             subMessage(WM_CHAR, AscW(chr))
+            subMessage(WM_KEYUP, intKey)
         Next
     End Sub
 
