@@ -21,13 +21,22 @@ Namespace cls共通
             AddHandler mtxtPassWord.KeyDown, AddressOf subPassWord_KeyDown
         End Sub
 
+        ''' <summary>The control that had the focus when the prompt opened.</summary>
+        Private mctlOwnerFocus As Control
+
         Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
             If Visible Then
+                mctlOwnerFocus = frmMASTER_GET.mfrmMASTER_GET.fncOwnerFocus(Me)
                 mtxtPassWord.Text = ""
                 mintPassWord = -1
                 mtxtPassWord.Select()
             End If
             MyBase.OnVisibleChanged(e)
+        End Sub
+
+        Protected Overrides Sub OnFormClosed(ByVal e As FormClosedEventArgs)
+            MyBase.OnFormClosed(e)
+            If mctlOwnerFocus IsNot Nothing Then mctlOwnerFocus.Focus()
         End Sub
 
         Private Sub subPassWord_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)

@@ -46,13 +46,29 @@ Namespace frmMASTER_GET
             AddHandler mlstData.DoubleClick, Sub() subPick()
         End Sub
 
+        ''' <summary>The control that had the focus when the dialog opened.</summary>
+        Private mctlOwnerFocus As Control
+
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
             Text = mMasters(mintInMaster)(1) & " 検索"
+            mctlOwnerFocus = fncOwnerFocus(Me)
             subCond_Add(1, mblnInCond2_Flag, mstrInCond2_Name, mlngInCond2_From, mlngInCond2_To)
             subCond_Add(0, mblnInCond1_Flag, mstrInCond1_Name, mlngInCond1_From, mlngInCond1_To)
             subList()
             MyBase.OnLoad(e)
         End Sub
+
+        ''' <summary>Hands the focus back as Windows does when a dialog closes (Mono without a window manager does not).</summary>
+        Protected Overrides Sub OnFormClosed(ByVal e As FormClosedEventArgs)
+            MyBase.OnFormClosed(e)
+            If mctlOwnerFocus IsNot Nothing Then mctlOwnerFocus.Focus()
+        End Sub
+
+        ''' <summary>The focused control of the screen under the dialog.</summary>
+        Public Shared Function fncOwnerFocus(ByVal frmDialog As Form) As Control
+            Dim frmOwner As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f IsNot frmDialog AndAlso f.Visible)
+            Return If(frmOwner Is Nothing, Nothing, frmOwner.ActiveControl)
+        End Function
 
         ''' <summary>A row of From/To boxes for a condition that is set and that the master can narrow.</summary>
         Private Sub subCond_Add(ByVal intI As Integer, ByVal blnFlag As Boolean, ByVal strName As String, ByVal lngFrom As Long, ByVal lngTo As Long)

@@ -16,11 +16,12 @@ Module Helper
     Public ReadOnly gMessages As New List(Of String)
 
     ''' <summary>Writes INI/初期設定.xml beside the tests from the shipped one, pointed at the test database.</summary>
-    Public Function fncSettings() As clsCommDB.mclsCommDB
+    Public Function fncSettings(Optional ByVal setup As Action(Of clsCommDB.mclsCommDB) = Nothing) As clsCommDB.mclsCommDB
         Dim objCommDB As New clsCommDB.mclsCommDB With {.mstrPATH = IO.Path.Combine(gstrBin, "Shipped")}
         Assert.True(objCommDB.pfc共通開始(Nothing))
         objCommDB.Xml初期設定.Xmlオラクル = objCommDB.Xml初期設定.Xmlオラクル.Replace("Database=mt1205", "Database=mt1205_test")
         objCommDB.mstrPATH = gstrBin
+        If setup IsNot Nothing Then setup(objCommDB)
         objCommDB.psb共通終了()
         Return objCommDB
     End Function
@@ -39,10 +40,10 @@ Module Helper
         End Using
     End Function
 
-    ''' <summary>Runs main() as the program starts, with new shared objects each time, and the
-    ''' scenario on the maintenance screen once it shows; closes the screen after it.</summary>
-    Public Sub subMain(ByVal scenario As Action(Of mFrmMT1205))
-        subReset()
+    ''' <summary>Runs main() as the program starts, with the settings (changed by setup) and new shared
+    ''' objects each time, and the scenario on the maintenance screen once it shows; closes the screen after it.</summary>
+    Public Sub subMain(ByVal scenario As Action(Of mFrmMT1205), Optional ByVal setup As Action(Of clsCommDB.mclsCommDB) = Nothing)
+        fncSettings(setup)
         ModMT1205_Main.gobjCommDB = New clsCommDB.mclsCommDB
         ModMT1205_Main.gobjTenpo = New clsTENPO.mclsTENPO
         ModMT1205_Main.gobjBumon = New clsBUMON.mclsBUMON
@@ -51,15 +52,18 @@ Module Helper
         ModMT1205_Main.gobjTaxmf = New clsTAXMF.mclsTAXMF
         ModMT1205_Main.gobjSiire = New clsSIIRE.mclsSIIRE
         ModMT1205_Main.gobjSName = New clsSNAME.mclsSNAME
-        subAnswer(Function(objForm)
-                      If Not TypeOf objForm Is mFrmMT1205 Then Return False
-                      Try
-                          scenario(CType(objForm, mFrmMT1205))
-                      Finally
-                          objForm.Close()
-                      End Try
-                      Return True
-                  End Function)
+        If scenario IsNot Nothing Then
+            ' The screen opens before the dialogs that the test has already lined up answers for.
+            subAnswer(Function(objForm)
+                          If Not TypeOf objForm Is mFrmMT1205 Then Return False
+                          Try
+                              scenario(CType(objForm, mFrmMT1205))
+                          Finally
+                              objForm.Close()
+                          End Try
+                          Return True
+                      End Function, True)
+        End If
         ModMT1205_Main.main()
         subCheck()
     End Sub
@@ -97,28 +101,38 @@ Module Helper
     End Sub
 
     ''' <summary>Answers the next dialog that opens: the handler gets it and says whether it is done.</summary>
-    Public Sub subAnswer(ByVal handler As Func(Of Form, Boolean))
-        mAnswers.Add(handler)
-        If mTimer Is Nothing Then
-            mTimer = New Timer With {.Interval = 100}
-            AddHandler mTimer.Tick, AddressOf subTick
-            mTimer.Start()
-        End If
+    Public Sub subAnswer(ByVal handler As Func(Of Form, Boolean), Optional ByVal blnFirst As Boolean = False)
+        mAnswers.Insert(If(blnFirst, 0, mAnswers.Count), handler)
+        If mTimer Is Nothing Then mTimer = fncTimer()
     End Sub
 
+    Private Function fncTimer() As Timer
+        Dim objTimer As New Timer With {.Interval = 100}
+        AddHandler objTimer.Tick, AddressOf subTick
+        objTimer.Start()
+        Return objTimer
+    End Function
+
     Private Sub subTick(ByVal sender As Object, ByVal e As EventArgs)
-        If mAnswers.Count = 0 OrElse Application.OpenForms.Count = 0 Then Exit Sub
+        If Application.OpenForms.Count = 0 Then Exit Sub
         Dim objForm As Form = Application.OpenForms(Application.OpenForms.Count - 1)
         If Not objForm.Visible Then Exit Sub
+        ' Mono's finalizer of a form that was shown as a dialog and never disposed fails (GDI+
+        ' InvalidParameter) and ends the process; the program disposes none of its forms.
+        GC.SuppressFinalize(objForm)
         If (Now - mLastAnswer).TotalSeconds > 20 Then
             ' Nothing answered this screen: close it rather than wait for ever.
             If mError Is Nothing Then mError = New TimeoutException("no answer for " & objForm.Text & " " & fncMsg(objForm))
             objForm.Close()
             Exit Sub
         End If
+        If mAnswers.Count = 0 Then Exit Sub
         ' Taken off the list while it runs, so that the dialogs it opens meet the next answers.
         Dim handler As Func(Of Form, Boolean) = mAnswers(0)
         mAnswers.RemoveAt(0)
+        ' A timer does not tick again while its handler runs: another one serves the dialogs this one opens.
+        Dim objTimer As Timer = mTimer
+        mTimer = fncTimer()
         Try
             If handler(objForm) Then
                 mLastAnswer = Now
@@ -128,6 +142,9 @@ Module Helper
         Catch ex As Exception
             If mError Is Nothing Then mError = ex
             objForm.Close()
+        Finally
+            mTimer.Dispose()
+            mTimer = objTimer
         End Try
     End Sub
 
@@ -156,18 +173,19 @@ Module Helper
 
     ''' <summary>The control that has the focus on the screen shown last.</summary>
     Public Function fncFocused() As Control
-        Dim objForm As Form = Application.OpenForms.Cast(Of Form).Last(Function(f) f.Visible)
-        Dim objCtl As Control = objForm
-        Do
+        Dim objCtl As Control = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible)
+        Do While objCtl IsNot Nothing
             Dim objChild As Control = objCtl.Controls.Cast(Of Control).FirstOrDefault(Function(c) c.ContainsFocus)
             If objChild Is Nothing Then Return objCtl
             objCtl = objChild
         Loop
+        Return Nothing
     End Function
 
     ''' <summary>Hands a keyboard message to the focused control as the message loop does.</summary>
     Private Sub subMessage(ByVal intMsg As Integer, ByVal intParam As Integer)
         Dim objCtl As Control = fncFocused()
+        If objCtl Is Nothing Then Exit Sub
         Dim msg As Message = Message.Create(objCtl.Handle, intMsg, New IntPtr(intParam), IntPtr.Zero)
         If Not objCtl.PreProcessMessage(msg) Then mWndProc.Invoke(objCtl, New Object() {msg})
         Application.DoEvents()
@@ -180,6 +198,18 @@ Module Helper
             If key <> Keys.ShiftKey Then subMessage(WM_KEYUP, key)
         Next
         If keyList.Contains(Keys.ShiftKey) Then subMessage(WM_KEYUP, Keys.ShiftKey)
+    End Sub
+
+    Public Sub subKeyDown(ByVal key As Keys)
+        subMessage(WM_KEYDOWN, key)
+    End Sub
+
+    ''' <summary>Selects the row of the code in a look-up and presses Enter on the list.</summary>
+    Public Sub subPick(ByVal objForm As Form, ByVal strCD As String)
+        Dim lstData As ListView = objForm.Controls.OfType(Of ListView).Single()
+        lstData.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = strCD).Selected = True
+        lstData.Focus()
+        subKey(Keys.Enter)
     End Sub
 
     ''' <summary>Types characters into the focused control: key down, the character, key up.</summary>
