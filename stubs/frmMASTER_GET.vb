@@ -101,7 +101,7 @@ Namespace frmMASTER_GET
             mtblData = clsCommDB.fncTable(mcnnMate, strSQL & " ORDER BY CD", values.ToArray())
             mlstData.Clear()
             For Each col As DataColumn In mtblData.Columns
-                mlstData.Columns.Add(col.ColumnName, -2)
+                mlstData.Columns.Add(col.ColumnName, If(mlstData.Columns.Count = 0, 80, 160))
             Next
             For Each row As DataRow In mtblData.Rows
                 mlstData.Items.Add(New ListViewItem(Array.ConvertAll(row.ItemArray, Function(o) CStr(o))))
