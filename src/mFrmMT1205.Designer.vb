@@ -1340,7 +1340,7 @@ Partial Class mFrmMT1205
         Me.txt税番号２.Nnsﾏｲﾅｽ = False
         Me.txt税番号２.Size = New System.Drawing.Size(28, 22)
         Me.txt税番号２.TabIndex = 58
-        Me.txt税番号２.Tag = "19"
+        Me.txt税番号２.Tag = "33"
         Me.txt税番号２.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'lbl税番号名称３
@@ -1389,7 +1389,7 @@ Partial Class mFrmMT1205
         Me.txt税番号３.Nnsﾏｲﾅｽ = False
         Me.txt税番号３.Size = New System.Drawing.Size(28, 22)
         Me.txt税番号３.TabIndex = 64
-        Me.txt税番号３.Tag = "19"
+        Me.txt税番号３.Tag = "34"
         Me.txt税番号３.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'mFrmMT1205

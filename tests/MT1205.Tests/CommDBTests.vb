@@ -1,5 +1,3 @@
-Imports Npgsql
-
 ''' <summary>clsCommDB: settings file, connection, server date, messages, write-back.</summary>
 Public Class CommDBTests
 

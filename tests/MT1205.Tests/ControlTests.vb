@@ -1,5 +1,3 @@
-Imports NnsTextBox
-
 ''' <summary>The input controls on a screen of their own.</summary>
 Public Class ControlTests
     Implements IDisposable

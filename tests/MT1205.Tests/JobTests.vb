@@ -232,6 +232,8 @@ Public Class JobTests
                     Assert.Equal({"住居", "大阪物産", "ポイント2倍", "非課税", "標準税率", "軽減税率", "免税（消耗品）"},
                                  {f.lbl分類名称.Text, f.lbl委託仕入先名称.Text, f.lbl顧客ポイント名称.Text, f.lbl税番号名称.Text,
                                   f.lbl税番号名称２.Text, f.lbl税番号名称３.Text, f.lbl免税区分名称.Text})
+                    Txt(f, "txt税番号３").Focus()
+                    Assert.Equal("税テーブルＮＯ３を入力してください　0-99", f.lblMemo1.Text)
                     subField(f, "txt顧客ポイント", "0")
                     subField(f, "txt委託仕入先", "9")
                     subField(f, "txt分類", "9")

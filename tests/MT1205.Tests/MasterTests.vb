@@ -1,5 +1,3 @@
-Imports Npgsql
-
 ''' <summary>The master classes on the test database.</summary>
 Public Class MasterTests
     Implements IDisposable
