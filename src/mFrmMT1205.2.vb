@@ -603,6 +603,7 @@ Partial Public Class mFrmMT1205
         ElseIf e = F設定 Then
             Dim objOUT As New FrmMT1205_設定
             objOUT.ShowDialog()
+            objOUT.Dispose()
             objOUT = Nothing
 
             ' Redraws the normal key row after the settings dialog closes.
@@ -790,7 +791,7 @@ Partial Public Class mFrmMT1205
                             Call subFkey_Function()
                             txt部門.Focus()
                         Case 25
-                            'ゾーン
+                            '税番号
                             txt税番号.Text = Format(.mlngOutCD, "00")
                             lbl税番号名称.Text = objHOME.mstrOutNM
                             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)

@@ -517,6 +517,8 @@ Partial Public Class mFrmMT1205
             ' A point rate of 0 means no points and is shown without a lookup.
             If intTONO = 0 Then
                 lbl顧客ポイント名称.Text = "ポイント付加しない"
+                mblnERR_On = False
+                Call SelectNextControl(txt顧客ポイント, True, True, True, True)
             Else
 
                 With gobjSName

@@ -329,9 +329,11 @@ Partial Public Class mFrmMT1205
                 End If
             End If
             If mbln有効(9) = True Then
-                ' This field has no blank test, so an empty マイナス部門 box raises InvalidCastException
-                ' instead of storing 0.
-                .mudtBUMON(0).mintMKUBN = CInt(txtマイナス部門.Text.Trim)
+                If txtマイナス部門.Text = "" Then
+                    .mudtBUMON(0).mintMKUBN = Nothing
+                Else
+                    .mudtBUMON(0).mintMKUBN = CInt(txtマイナス部門.Text.Trim)
+                End If
             End If
             If mbln有効(10) = True Then
                 If txt部門原価率.Text = "" Then

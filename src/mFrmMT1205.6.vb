@@ -316,6 +316,7 @@ Partial Public Class mFrmMT1205
                             txt委託区分.Visible = True
                             lbl委託区分コメント.Visible = True
 
+                            lbl委託区分.Text = mudt項目Data(i).mstrName
                             lbl委託区分.Top = mudt項目Data(i).mintLine
                             txt委託区分.Top = mudt項目Data(i).mintLine
                             lbl委託区分コメント.Top = mudt項目Data(i).mintLine

@@ -79,6 +79,8 @@ Namespace NnsTextBox
 
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             If Text = "" AndAlso Focused Then RaiseEvent NnsFurigana("")
+            ' A value that the program puts in is not the user's mistake.
+            If Not Focused AndAlso NnsErrValue Then NnsErrValue = False : mErrBoxes.Remove(Me)
             MyBase.OnTextChanged(e)
         End Sub
 
@@ -98,7 +100,7 @@ Namespace NnsTextBox
 
         ''' <summary>The check runs before the form hears of the focus loss.</summary>
         Protected Overrides Sub OnLostFocus(ByVal e As EventArgs)
-            If NnsExitCheck Then
+            If NnsExitCheck AndAlso Not mblnFocusBack Then
                 NnsErrValue = Not fnc入力Check()
                 If NnsErrValue Then
                     mErrBoxes.Add(Me)
@@ -112,9 +114,15 @@ Namespace NnsTextBox
             MyBase.OnLostFocus(e)
         End Sub
 
+        ''' <summary>True while the box takes the focus back: when the program moves it on again at once,
+        ''' the box stays in error and does not take it back again.</summary>
+        Private mblnFocusBack As Boolean
+
         ''' <summary>Once the focus has moved on, takes it back to the box in error.</summary>
         Private Sub subFocus_Back()
+            mblnFocusBack = True
             Focus()
+            mblnFocusBack = False
         End Sub
 
         ''' <summary>Takes the default into an empty box, checks the range or date and formats a good value.</summary>

@@ -147,6 +147,20 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Job04_F12_WithoutConfirmation_SavesABlankMinusDepartmentAs0()
+        subMain(Sub(f)
+                    subType("966")
+                    subKey(Keys.Enter)
+                    Txt(f, "txtマイナス部門").Focus()
+                    subKey(Keys.Delete)
+                    Assert.Equal("", Txt(f, "txtマイナス部門").Text)
+                    subKey(Keys.F12)
+                    Assert.Equal("部門番号 : 966 を新規登録しました。", f.CntFP.mcntFPstrMsg)
+                End Sub, Sub(s) s.Xml初期設定.Xml実行チェック = "False")
+        Assert.Equal(0, fncScalar("SELECT MKUBN FROM BUMON WHERE KAISYA = 1 AND CD = 966"))
+    End Sub
+
+    <Fact>
     Public Sub Job05_F12_SavesAChange()
         subCopy(962)
         subAnswerMsg("Yes")
@@ -197,6 +211,21 @@ Public Class JobTests
                     subKey(Keys.F3)
                     Assert.Equal({"", "", ""}, {Txt(f, "txt部門").Text, Txt(f, "txt漢字").Text, f.lbl分類名称.Text})
                     Assert.True(Txt(f, "txt部門").Enabled)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job07_F3_FromTheClassification_ClearsTheScreen()
+        subMain(Sub(f)
+                    subType("10")
+                    subKey(Keys.Enter)
+                    Txt(f, "txt分類").Focus()
+                    subKey(Keys.F3)
+                    Assert.Same(Txt(f, "txt部門"), fncFocused())
+                    Assert.Equal("", Txt(f, "txt漢字").Text)
+                    subType("20")
+                    subKey(Keys.Enter)
+                    Assert.False(NnsTextBox.NnsTextBox.NnsErrValueSh)
                 End Sub)
     End Sub
 
