@@ -118,7 +118,7 @@ Module Helper
         Dim objForm As Form = Application.OpenForms(Application.OpenForms.Count - 1)
         If Not objForm.Visible Then Exit Sub
         ' Mono's finalizer of a form that was shown as a dialog and never disposed fails (GDI+
-        ' InvalidParameter) and ends the process; the program disposes none of its forms.
+        ' InvalidParameter) and ends the process; the program disposes only the settings screen.
         GC.SuppressFinalize(objForm)
         If (Now - mLastAnswer).TotalSeconds > 20 Then
             ' Nothing answered this screen: close it rather than wait for ever.
