@@ -290,13 +290,13 @@ Partial Public Class mFrmMT1205
 
 
         With Me
-            Fkey(eFunctionKey.F1登録) = True
-            Fkey(eFunctionKey.F3取消) = True
-            Fkey(eFunctionKey.F5前頁) = True
-            Fkey(eFunctionKey.F6次頁) = True
-            Fkey(eFunctionKey.F7削除) = True
-            Fkey(eFunctionKey.F8検索) = True
-            Fkey(eFunctionKey.F9) = True
+            Fkey(F終了) = True
+            Fkey(F中止) = True
+            Fkey(Fフリー) = True
+            Fkey(F新規) = True
+            Fkey(F変更) = True
+            Fkey(F削除) = True
+            Fkey(F出力) = True
             Fkey(F検索) = True
             Fkey(F実行) = False
             Fkey(F担当) = True

@@ -200,9 +200,9 @@ Partial Public Class mFrmMT1205
         ' The confirmation is asked only when gblnIni実行chk is True. Otherwise the operation runs
         ' without a prompt.
         If gblnIni実行chk = True Then
-            If mint処理区分 = 1 Then
+            If mint処理区分 = 新規 Then
                 strMsg = "　新規登録処理　を実行してもいいですか？　"
-            ElseIf mint処理区分 = 2 Then
+            ElseIf mint処理区分 = 変更 Then
                 strMsg = "　変更登録処理　を実行してもいいですか？　"
             ElseIf mint処理区分 = 削除 Then
                 strMsg = "　削除処理　を実行してもいいですか？　"
@@ -222,7 +222,7 @@ Partial Public Class mFrmMT1205
             ret = gobjBumon.fnc部門_get()
         End With
         'トランザクションデータを作成する 
-        If mint処理区分 = 1 Then
+        If mint処理区分 = 新規 Then
             If ret = True Then
                 MsgBox("すでに登録されています。" & vbCrLf & vbCrLf & "メンテナンス中に他で登録されたと思われます。", MsgBoxStyle.OkOnly, "警告")
                 blnRet = False
@@ -236,7 +236,7 @@ Partial Public Class mFrmMT1205
                 MsgBox("まだ登録されていません。" & vbCrLf & vbCrLf & "メンテナンス中に他で削除されたと思われます。", MsgBoxStyle.OkOnly, "警告")
                 blnRet = False
             Else
-                If mint処理区分 = 2 Then
+                If mint処理区分 = 変更 Then
                     blnRet = fnc変更処理()
                 Else
                     blnRet = fnc削除処理()
@@ -245,9 +245,9 @@ Partial Public Class mFrmMT1205
         End If
 
         If blnRet = True Then
-            If mint処理区分 = 1 Then
+            If mint処理区分 = 新規 Then
                 CntFP.mcntFPstrMsg = "部門番号 : " & mintBumon & " を新規登録しました。"
-            ElseIf mint処理区分 = 2 Then
+            ElseIf mint処理区分 = 変更 Then
                 CntFP.mcntFPstrMsg = "部門番号 : " & mintBumon & " を変更登録しました。"
             ElseIf mint処理区分 = 削除 Then
                 CntFP.mcntFPstrMsg = "部門番号 : " & mintBumon & " を削除しました。"

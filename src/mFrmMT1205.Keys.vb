@@ -53,13 +53,13 @@ Partial Public Class mFrmMT1205
         cntTextBox(8) = txt在庫更新
         cntTextBox(9) = txtマイナス部門
         cntTextBox(10) = txt部門原価率
-        cntTextBox(F検索) = txt委託区分
-        cntTextBox(F実行) = txt消化区分
-        cntTextBox(F担当) = txt委託仕入先
+        cntTextBox(11) = txt委託区分
+        cntTextBox(12) = txt消化区分
+        cntTextBox(13) = txt委託仕入先
         cntTextBox(14) = txt顧客履歴
         cntTextBox(15) = txt顧客更新
         cntTextBox(16) = txt顧客ポイント
-        cntTextBox(F設定) = txt税区分売上
+        cntTextBox(17) = txt税区分売上
         cntTextBox(18) = txt税区分仕入
         cntTextBox(19) = txt税番号
         cntTextBox(20) = txt売上値引率
@@ -76,8 +76,7 @@ Partial Public Class mFrmMT1205
         For intI = 2 To mintMax_項目
             Select Case intI
                 ' Only these indices are left unassigned above. Every other slot from 2 to
-                ' mintMax_項目 must hold a text box, or AddHandler fails. F検索, F実行, F担当 and F設定
-                ' double as slot numbers here.
+                ' mintMax_項目 must hold a text box, or AddHandler fails.
                 Case 26, 27, 29, 30, 31, 32
                 Case Else
                     AddHandler cntTextBox(intI).Leave, AddressOf subTextBox_Leave
@@ -112,81 +111,81 @@ Partial Public Class mFrmMT1205
         CntFP.mcntFPintF_FUNC(0) = True
 
         'F1キー
-        CntFP.mcntFPintF_FUNC(1) = True
+        CntFP.mcntFPintF_FUNC(F終了) = True
         'F1キー名称
-        CntFP.mcntFPstrL_NAME(1) = "F1"
+        CntFP.mcntFPstrL_NAME(F終了) = "F1"
         'F1キーボタン上表示名称
-        CntFP.mcntFPstrB_NAME(1) = "終了"
+        CntFP.mcntFPstrB_NAME(F終了) = "終了"
         'F1キーボタン上文字色
-        CntFP.mcntFPcolBColor(1) = System.Drawing.Color.LightCoral
+        CntFP.mcntFPcolBColor(F終了) = System.Drawing.Color.LightCoral
         'F1キー名称文字色
-        CntFP.mcntFPcolFColor(1) = System.Drawing.Color.Black
+        CntFP.mcntFPcolFColor(F終了) = System.Drawing.Color.Black
 
         'F3キー
-        CntFP.mcntFPintF_FUNC(3) = True
+        CntFP.mcntFPintF_FUNC(F中止) = True
         'F3キー名称
-        CntFP.mcntFPstrL_NAME(3) = "F3"
+        CntFP.mcntFPstrL_NAME(F中止) = "F3"
         'F3キーボタン上表示名称
-        CntFP.mcntFPstrB_NAME(3) = "中止"
+        CntFP.mcntFPstrB_NAME(F中止) = "中止"
         'F3キーボタン上部色
-        CntFP.mcntFPcolBColor(3) = System.Drawing.Color.LightPink
+        CntFP.mcntFPcolBColor(F中止) = System.Drawing.Color.LightPink
         'F3キー名称文字色
-        CntFP.mcntFPcolFColor(3) = System.Drawing.Color.Red
+        CntFP.mcntFPcolFColor(F中止) = System.Drawing.Color.Red
 
         'F5キー
-        CntFP.mcntFPintF_FUNC(5) = True
+        CntFP.mcntFPintF_FUNC(Fフリー) = True
         'F5キー名称
-        CntFP.mcntFPstrL_NAME(5) = "F5"
+        CntFP.mcntFPstrL_NAME(Fフリー) = "F5"
         'F5キーボタン上表示名称
-        CntFP.mcntFPstrB_NAME(5) = "フリー"
+        CntFP.mcntFPstrB_NAME(Fフリー) = "フリー"
         'F5キーボタン上部色
-        CntFP.mcntFPcolBColor(5) = gcolBフリー
+        CntFP.mcntFPcolBColor(Fフリー) = gcolBフリー
         'F5キー名称文字色
-        CntFP.mcntFPcolFColor(5) = gcolFフリー
+        CntFP.mcntFPcolFColor(Fフリー) = gcolFフリー
 
         'F6キー
-        CntFP.mcntFPintF_FUNC(6) = True
+        CntFP.mcntFPintF_FUNC(F新規) = True
         'F6キー名称
-        CntFP.mcntFPstrL_NAME(6) = "F6"
+        CntFP.mcntFPstrL_NAME(F新規) = "F6"
         'F6キーボタン上表示名称
-        CntFP.mcntFPstrB_NAME(6) = "新規"
+        CntFP.mcntFPstrB_NAME(F新規) = "新規"
         'F6キーボタン上部色
-        CntFP.mcntFPcolBColor(6) = gcolB新規
+        CntFP.mcntFPcolBColor(F新規) = gcolB新規
         'F6キー名称文字色
-        CntFP.mcntFPcolFColor(6) = gcolF新規
+        CntFP.mcntFPcolFColor(F新規) = gcolF新規
 
         'F7キー
-        CntFP.mcntFPintF_FUNC(7) = True
+        CntFP.mcntFPintF_FUNC(F変更) = True
         'F7キー名称
-        CntFP.mcntFPstrL_NAME(7) = "F7"
+        CntFP.mcntFPstrL_NAME(F変更) = "F7"
         'F7キーボタン上表示名称
-        CntFP.mcntFPstrB_NAME(7) = "変更"
+        CntFP.mcntFPstrB_NAME(F変更) = "変更"
         'F7キーボタン上部色
-        CntFP.mcntFPcolBColor(7) = gcolB変更
+        CntFP.mcntFPcolBColor(F変更) = gcolB変更
         'F7キー名称文字色
-        CntFP.mcntFPcolFColor(7) = gcolF変更
+        CntFP.mcntFPcolFColor(F変更) = gcolF変更
 
         'F8キー
-        CntFP.mcntFPintF_FUNC(8) = True
+        CntFP.mcntFPintF_FUNC(F削除) = True
         'F8キー名称
-        CntFP.mcntFPstrL_NAME(8) = "F8"
+        CntFP.mcntFPstrL_NAME(F削除) = "F8"
         'F8キーボタン上表示名称
-        CntFP.mcntFPstrB_NAME(8) = "削除"
+        CntFP.mcntFPstrB_NAME(F削除) = "削除"
         'F8キーボタン上部色
-        CntFP.mcntFPcolBColor(8) = gcolB削除
+        CntFP.mcntFPcolBColor(F削除) = gcolB削除
         'F8キー名称文字色
-        CntFP.mcntFPcolFColor(8) = gcolF削除
+        CntFP.mcntFPcolFColor(F削除) = gcolF削除
 
         'F9キー
-        CntFP.mcntFPintF_FUNC(9) = True
+        CntFP.mcntFPintF_FUNC(F出力) = True
         'F9キー名称
-        CntFP.mcntFPstrL_NAME(9) = "F9"
+        CntFP.mcntFPstrL_NAME(F出力) = "F9"
         'F9キーボタン上表示名称
-        CntFP.mcntFPstrB_NAME(9) = "出力"
+        CntFP.mcntFPstrB_NAME(F出力) = "出力"
         'F9キーボタン上部色
-        CntFP.mcntFPcolBColor(9) = gcolB印字
+        CntFP.mcntFPcolBColor(F出力) = gcolB印字
         'F9キー名称文字色
-        CntFP.mcntFPcolFColor(9) = gcolF印字
+        CntFP.mcntFPcolFColor(F出力) = gcolF印字
 
         'F11キー
         CntFP.mcntFPintF_FUNC(F検索) = False
@@ -244,7 +243,7 @@ Partial Public Class mFrmMT1205
         mconCONTROL = txt部門
 
         '初期処理区分設定
-        mint処理区分 = 0
+        mint処理区分 = フリー
         ' mconCONTROL must be set before this call, because sub処理区分画面設定 ends by focusing it.
         Call sub処理区分画面設定()
 
@@ -436,7 +435,7 @@ Partial Public Class mFrmMT1205
 
         ' Only F1, F3 and the staff key drop the exit check of the active field. Any other key
         ' leaves the checks as they are.
-        If Not (intI = 1 Or intI = 3 Or intI = F担当) Then
+        If Not (intI = F終了 Or intI = F中止 Or intI = F担当) Then
             Exit Sub
         End If
 
@@ -522,30 +521,30 @@ Partial Public Class mFrmMT1205
     '**********************************************************************
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
 
-        If e = 1 Then
+        If e = F終了 Then
             '終了
             Me.Close()
-        ElseIf e = 3 Then
+        ElseIf e = F中止 Then
             Call sub画面初期化()
 
-        ElseIf e = 5 Then
+        ElseIf e = Fフリー Then
             'フリー設定
-            mint処理区分 = 0
+            mint処理区分 = フリー
             Call sub処理区分画面設定()
 
-        ElseIf e = 6 Then
+        ElseIf e = F新規 Then
             '新規設定
-            mint処理区分 = 1
+            mint処理区分 = 新規
             Call sub処理区分画面設定()
-        ElseIf e = 7 Then
+        ElseIf e = F変更 Then
             '変更設定
-            mint処理区分 = 2
+            mint処理区分 = 変更
             Call sub処理区分画面設定()
-        ElseIf e = 8 Then
+        ElseIf e = F削除 Then
             '削除設定
-            mint処理区分 = 3
+            mint処理区分 = 削除
             Call sub処理区分画面設定()
-        ElseIf e = 9 Then
+        ElseIf e = F出力 Then
             '印刷
             Dim objOUT As New frmBUMON_Out.mFrmBUMON_OUT
             With objOUT
@@ -625,31 +624,31 @@ Partial Public Class mFrmMT1205
 
         'タイトル
         Select Case mint処理区分
-            Case 0
+            Case フリー
                 BackColor = gcolBフリー
                 lbl処理区分.ForeColor = gcolFフリー
                 lbl処理区分.Text = gstrフリー処理
 
-            Case 1
+            Case 新規
                 BackColor = gcolB新規
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF新規
                 lbl処理区分.Text = gstr新規処理
 
 
-            Case 2
+            Case 変更
                 BackColor = gcolB変更
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF変更
                 lbl処理区分.Text = gstr変更処理
 
-            Case 3
+            Case 削除
                 BackColor = gcolB削除
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF削除
                 lbl処理区分.Text = gstr削除処理
 
-            Case 4
+            Case 出力
                 BackColor = gcolB印字
                 lbl処理区分.Text = gstr印字処理
                 lbl処理区分.ForeColor = gcolF印字

@@ -14,24 +14,24 @@ Partial Public Class mFrmMT1205
 
         ' Only mode 1 (new entry) rejects an existing department; modes 0, 2 and 3 load it for
         ' display, and mode 0 becomes edit mode 2 below.
-        If mint処理区分 = 0 Or mint処理区分 = 2 Or mint処理区分 = 3 Then
+        If mint処理区分 = フリー Or mint処理区分 = 変更 Or mint処理区分 = 削除 Then
             Call sub部門内容表示()
 
             lbl部門コメント.Text = ""
 
-            If mint処理区分 = 0 Then mint処理区分 = 2
+            If mint処理区分 = フリー Then mint処理区分 = 変更
 
             '画面項目設定ファンクション
             Call sub処理区分画面設定()
 
             'ファンクションキー設定
-            Fkey(1) = False
-            Fkey(3) = True
-            Fkey(5) = False
-            Fkey(6) = False
-            Fkey(7) = True
-            Fkey(8) = True
-            Fkey(9) = False
+            Fkey(F終了) = False
+            Fkey(F中止) = True
+            Fkey(Fフリー) = False
+            Fkey(F新規) = False
+            Fkey(F変更) = True
+            Fkey(F削除) = True
+            Fkey(F出力) = False
             Fkey(F検索) = False
             Fkey(F実行) = True
             Fkey(F担当) = False
@@ -65,9 +65,9 @@ Partial Public Class mFrmMT1205
 
         ' A missing department is accepted only in mode 0 or 1, and the screen is then fixed to
         ' mode 1 (new entry), filled with the default values.
-        If mint処理区分 = 0 Or mint処理区分 = 1 Then
+        If mint処理区分 = フリー Or mint処理区分 = 新規 Then
             lbl部門コメント.Text = ""
-            mint処理区分 = 1
+            mint処理区分 = 新規
             txt漢字.Text = mudt項目Data(3).mstrNewSet
             txt仮名.Text = mudt項目Data(4).mstrNewSet
             ' Every default goes through CInt or CDec, so a blank or non-numeric default throws
@@ -78,15 +78,13 @@ Partial Public Class mFrmMT1205
             txt在庫更新.Text = Format(CInt(mudt項目Data(8).mstrNewSet.Trim), "0")
             txtマイナス部門.Text = Format(CInt(mudt項目Data(9).mstrNewSet.Trim), "0")
             txt部門原価率.Text = Format(CDec(mudt項目Data(10).mstrNewSet.Trim), "####0.00")
-            ' The constants F検索, F実行, F担当 and F設定 serve as item indexes here, so changing their
-            ' values changes which default each field takes.
-            txt委託区分.Text = Format(CInt(mudt項目Data(F検索).mstrNewSet.Trim), "0")
-            txt消化区分.Text = Format(CInt(mudt項目Data(F実行).mstrNewSet.Trim), "0")
-            txt委託仕入先.Text = Format(CInt(mudt項目Data(F担当).mstrNewSet.Trim), "000000")
+            txt委託区分.Text = Format(CInt(mudt項目Data(11).mstrNewSet.Trim), "0")
+            txt消化区分.Text = Format(CInt(mudt項目Data(12).mstrNewSet.Trim), "0")
+            txt委託仕入先.Text = Format(CInt(mudt項目Data(13).mstrNewSet.Trim), "000000")
             txt顧客履歴.Text = Format(CInt(mudt項目Data(14).mstrNewSet.Trim), "0")
             txt顧客更新.Text = Format(CInt(mudt項目Data(15).mstrNewSet.Trim), "0")
             txt顧客ポイント.Text = Format(CInt(mudt項目Data(16).mstrNewSet.Trim), "00")
-            txt税区分売上.Text = Format(CInt(mudt項目Data(F設定).mstrNewSet.Trim), "0")
+            txt税区分売上.Text = Format(CInt(mudt項目Data(17).mstrNewSet.Trim), "0")
             txt税区分仕入.Text = Format(CInt(mudt項目Data(18).mstrNewSet.Trim), "0")
             txt税番号.Text = Format(CInt(mudt項目Data(19).mstrNewSet.Trim), "00")
             txt売上値引率.Text = Format(CDec(mudt項目Data(20).mstrNewSet.Trim), "####0.00")
@@ -113,13 +111,13 @@ Partial Public Class mFrmMT1205
             Call sub処理区分画面設定()
 
             'ファンクションキー設定
-            Fkey(1) = False
-            Fkey(3) = True
-            Fkey(5) = False
-            Fkey(6) = False
-            Fkey(7) = False
-            Fkey(8) = False
-            Fkey(9) = False
+            Fkey(F終了) = False
+            Fkey(F中止) = True
+            Fkey(Fフリー) = False
+            Fkey(F新規) = False
+            Fkey(F変更) = False
+            Fkey(F削除) = False
+            Fkey(F出力) = False
             Fkey(F検索) = False
             Fkey(F実行) = True
             Fkey(F担当) = False
