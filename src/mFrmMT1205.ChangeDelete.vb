@@ -30,185 +30,180 @@ Partial Public Class mFrmMT1205
     ''************************************************************************************************
     Private Function fnc変更処理() As Boolean
 
-        Dim Index As Integer
-
-
         ' The staff code goes on the shared gobjBumon object itself, not on the record element.
         gobjBumon.mlngTANTO = glngIni担当者
 
         With gobjBumon
-            Index = 0
-
             ' Only element 0 of mudtBUMON is used. The company from the ini settings and mintBumon
             ' together form the record key.
-            .mudtBUMON(Index).mintKAISYA = gintIni会社
-            .mudtBUMON(Index).mintCD = mintBumon
+            .mudtBUMON(0).mintKAISYA = gintIni会社
+            .mudtBUMON(0).mintCD = mintBumon
 
-            .mudtBUMON(Index).mstrNM = txt漢字.Text.Trim
-            .mudtBUMON(Index).mstrKANA = txt仮名.Text.Trim
+            .mudtBUMON(0).mstrNM = txt漢字.Text.Trim
+            .mudtBUMON(0).mstrKANA = txt仮名.Text.Trim
 
             ' Every field below follows the same rule: an exactly empty box stores 0. A box
             ' holding only spaces passes the check, then Trim leaves "" and CInt throws. CInt
             ' rounds non-integer text half to even, so "2.5" stores 2.
             If txt分類.Text = "" Then
-                .mudtBUMON(Index).mintGRUP = 0
+                .mudtBUMON(0).mintGRUP = 0
             Else
-                .mudtBUMON(Index).mintGRUP = CInt(txt分類.Text.Trim)
+                .mudtBUMON(0).mintGRUP = CInt(txt分類.Text.Trim)
             End If
 
             If txt部門区分１.Text = "" Then
-                .mudtBUMON(Index).mintBKUBN1 = 0
+                .mudtBUMON(0).mintBKUBN1 = 0
             Else
-                .mudtBUMON(Index).mintBKUBN1 = CInt(txt部門区分１.Text.Trim)
+                .mudtBUMON(0).mintBKUBN1 = CInt(txt部門区分１.Text.Trim)
             End If
 
             If txt部門区分２.Text = "" Then
-                .mudtBUMON(Index).mintBKUBN2 = 0
+                .mudtBUMON(0).mintBKUBN2 = 0
             Else
-                .mudtBUMON(Index).mintBKUBN2 = CInt(txt部門区分２.Text.Trim)
+                .mudtBUMON(0).mintBKUBN2 = CInt(txt部門区分２.Text.Trim)
             End If
 
             If txt在庫更新.Text = "" Then
-                .mudtBUMON(Index).mintZKUBN = 0
+                .mudtBUMON(0).mintZKUBN = 0
             Else
-                .mudtBUMON(Index).mintZKUBN = CInt(txt在庫更新.Text.Trim)
+                .mudtBUMON(0).mintZKUBN = CInt(txt在庫更新.Text.Trim)
             End If
 
             If txtマイナス部門.Text = "" Then
-                .mudtBUMON(Index).mintMKUBN = 0
+                .mudtBUMON(0).mintMKUBN = 0
             Else
-                .mudtBUMON(Index).mintMKUBN = CInt(txtマイナス部門.Text.Trim)
+                .mudtBUMON(0).mintMKUBN = CInt(txtマイナス部門.Text.Trim)
             End If
 
             ' The cost rate and the sales discount rate use CDec, so their fractional part is
             ' kept.
             If txt部門原価率.Text = "" Then
-                .mudtBUMON(Index).mdecGENKARITU = 0
+                .mudtBUMON(0).mdecGENKARITU = 0
             Else
-                .mudtBUMON(Index).mdecGENKARITU = CDec(txt部門原価率.Text.Trim)
+                .mudtBUMON(0).mdecGENKARITU = CDec(txt部門原価率.Text.Trim)
             End If
 
             If txt委託区分.Text = "" Then
-                .mudtBUMON(Index).mintIKUBN = 0
+                .mudtBUMON(0).mintIKUBN = 0
             Else
-                .mudtBUMON(Index).mintIKUBN = CInt(txt委託区分.Text.Trim)
+                .mudtBUMON(0).mintIKUBN = CInt(txt委託区分.Text.Trim)
             End If
 
             If txt消化区分.Text = "" Then
-                .mudtBUMON(Index).mintSYOKA = 0
+                .mudtBUMON(0).mintSYOKA = 0
             Else
-                .mudtBUMON(Index).mintSYOKA = CInt(txt消化区分.Text.Trim)
+                .mudtBUMON(0).mintSYOKA = CInt(txt消化区分.Text.Trim)
             End If
 
             If txt委託仕入先.Text = "" Then
-                .mudtBUMON(Index).mintISIIRE = 0
+                .mudtBUMON(0).mintISIIRE = 0
             Else
-                .mudtBUMON(Index).mintISIIRE = CInt(txt委託仕入先.Text.Trim)
+                .mudtBUMON(0).mintISIIRE = CInt(txt委託仕入先.Text.Trim)
             End If
 
             If txt顧客履歴.Text = "" Then
-                .mudtBUMON(Index).mintKRRKI = 0
+                .mudtBUMON(0).mintKRRKI = 0
             Else
-                .mudtBUMON(Index).mintKRRKI = CInt(txt顧客履歴.Text.Trim)
+                .mudtBUMON(0).mintKRRKI = CInt(txt顧客履歴.Text.Trim)
             End If
 
             If txt顧客更新.Text = "" Then
-                .mudtBUMON(Index).mintKYKF = 0
+                .mudtBUMON(0).mintKYKF = 0
             Else
-                .mudtBUMON(Index).mintKYKF = CInt(txt顧客更新.Text.Trim)
+                .mudtBUMON(0).mintKYKF = CInt(txt顧客更新.Text.Trim)
             End If
 
             If Me.txt顧客ポイント.Text = "" Then
-                .mudtBUMON(Index).mintPBAISU = 0
+                .mudtBUMON(0).mintPBAISU = 0
             Else
-                .mudtBUMON(Index).mintPBAISU = CInt(Me.txt顧客ポイント.Text.Trim)
+                .mudtBUMON(0).mintPBAISU = CInt(Me.txt顧客ポイント.Text.Trim)
             End If
 
             If txt税区分売上.Text = "" Then
-                .mudtBUMON(Index).mintURITAX = 0
+                .mudtBUMON(0).mintURITAX = 0
             Else
-                .mudtBUMON(Index).mintURITAX = CInt(txt税区分売上.Text.Trim)
+                .mudtBUMON(0).mintURITAX = CInt(txt税区分売上.Text.Trim)
             End If
 
             If txt税区分仕入.Text = "" Then
-                .mudtBUMON(Index).mintSIRTAX = 0
+                .mudtBUMON(0).mintSIRTAX = 0
             Else
-                .mudtBUMON(Index).mintSIRTAX = CInt(txt税区分仕入.Text.Trim)
+                .mudtBUMON(0).mintSIRTAX = CInt(txt税区分仕入.Text.Trim)
             End If
 
             If txt税番号.Text = "" Then
-                .mudtBUMON(Index).mintTAXNO = 0
+                .mudtBUMON(0).mintTAXNO = 0
             Else
-                .mudtBUMON(Index).mintTAXNO = CInt(txt税番号.Text.Trim)
+                .mudtBUMON(0).mintTAXNO = CInt(txt税番号.Text.Trim)
             End If
 
             If txt売上値引率.Text = "" Then
-                .mudtBUMON(Index).mDECNBRITU = 0
+                .mudtBUMON(0).mDECNBRITU = 0
             Else
-                .mudtBUMON(Index).mDECNBRITU = CDec(txt売上値引率.Text.Trim)
+                .mudtBUMON(0).mDECNBRITU = CDec(txt売上値引率.Text.Trim)
             End If
 
             ' Only an exactly empty box stores 0. Otherwise the slashes are stripped before
             ' conversion, so "2005/02/23" is stored as 20050223.
             If txt売上値引開始.Text = "" Then
-                .mudtBUMON(Index).mintNBSDATE = 0
+                .mudtBUMON(0).mintNBSDATE = 0
             Else
                 ' 2005.2.23 /入り日付対応
-                .mudtBUMON(Index).mintNBSDATE = CInt(Replace(txt売上値引開始.Text.Trim, "/", ""))
+                .mudtBUMON(0).mintNBSDATE = CInt(Replace(txt売上値引開始.Text.Trim, "/", ""))
             End If
 
             If txt売上値引終了.Text = "" Then
-                .mudtBUMON(Index).mintNBEDATE = 0
+                .mudtBUMON(0).mintNBEDATE = 0
             Else
                 ' 2005.2.23 /入り日付対応
-                .mudtBUMON(Index).mintNBEDATE = CInt(Replace(txt売上値引終了.Text.Trim, "/", ""))
+                .mudtBUMON(0).mintNBEDATE = CInt(Replace(txt売上値引終了.Text.Trim, "/", ""))
             End If
 
             If txt値引対象１.Text = "" Then
-                .mudtBUMON(Index).mintNKUBN1 = 0
+                .mudtBUMON(0).mintNKUBN1 = 0
             Else
-                .mudtBUMON(Index).mintNKUBN1 = CInt(txt値引対象１.Text.Trim)
+                .mudtBUMON(0).mintNKUBN1 = CInt(txt値引対象１.Text.Trim)
             End If
 
             If txt値引対象２.Text = "" Then
-                .mudtBUMON(Index).mintNKUBN2 = 0
+                .mudtBUMON(0).mintNKUBN2 = 0
             Else
-                .mudtBUMON(Index).mintNKUBN2 = CInt(txt値引対象２.Text.Trim)
+                .mudtBUMON(0).mintNKUBN2 = CInt(txt値引対象２.Text.Trim)
             End If
 
             If txtゾーン.Text = "" Then
-                .mudtBUMON(Index).mintZONE = 0
+                .mudtBUMON(0).mintZONE = 0
             Else
                 ' Unlike the other fields, the zone and tax-exemption boxes are converted without
                 ' Trim.
-                .mudtBUMON(Index).mintZONE = CInt(txtゾーン.Text)
+                .mudtBUMON(0).mintZONE = CInt(txtゾーン.Text)
             End If
 
             If txt免税区分.Text = "" Then
-                .mudtBUMON(Index).mintMENKUBN = 0
+                .mudtBUMON(0).mintMENKUBN = 0
             Else
-                .mudtBUMON(Index).mintMENKUBN = CInt(txt免税区分.Text)
+                .mudtBUMON(0).mintMENKUBN = CInt(txt免税区分.Text)
             End If
 
             If txt税番号２.Text = "" Then
-                .mudtBUMON(Index).mintTAXNO2 = 0
+                .mudtBUMON(0).mintTAXNO2 = 0
             Else
-                .mudtBUMON(Index).mintTAXNO2 = CInt(txt税番号２.Text.Trim)
+                .mudtBUMON(0).mintTAXNO2 = CInt(txt税番号２.Text.Trim)
             End If
 
             If txt税番号３.Text = "" Then
-                .mudtBUMON(Index).mintTAXNO_D = 0
+                .mudtBUMON(0).mintTAXNO_D = 0
             Else
-                .mudtBUMON(Index).mintTAXNO_D = CInt(txt税番号３.Text.Trim)
+                .mudtBUMON(0).mintTAXNO_D = CInt(txt税番号３.Text.Trim)
             End If
 
 
 
             ' マスタ関連情報設定
-            .mudtBUMON(Index).mintTNMTNO = gintIni端末
+            .mudtBUMON(0).mintTNMTNO = gintIni端末
             ' Unlike the delete path, the change path does not clear the record first. Any field
             ' of mudtBUMON(0) not assigned above keeps whatever value it already held.
-            .mudtBUMON(Index).mstrPGMID = gstrPGMID
+            .mudtBUMON(0).mstrPGMID = gstrPGMID
             ' トランザクション発生
             Return gobjBumon.fncCreateTransa(2, "")
 
@@ -233,16 +228,13 @@ Partial Public Class mFrmMT1205
 
         With gobjBumon
 
-            Dim Index As Integer
-            Index = 0
+            .mudtBUMON(0).mintKAISYA = gintIni会社
+            .mudtBUMON(0).mintCD = mintBumon
 
-            .mudtBUMON(Index).mintKAISYA = gintIni会社
-            .mudtBUMON(Index).mintCD = mintBumon
-
-            .mudtBUMON(Index).mintTNMTNO = gintIni端末
+            .mudtBUMON(0).mintTNMTNO = gintIni端末
             ' Delete passes 3 to fncCreateTransa and change passes 2. Only the key and the
             ' terminal and program fields are set for a delete.
-            .mudtBUMON(Index).mstrPGMID = gstrPGMID
+            .mudtBUMON(0).mstrPGMID = gstrPGMID
             ' トランザクション発生
             Return gobjBumon.fncCreateTransa(3, "")
 

@@ -143,26 +143,23 @@ Partial Public Class mFrmMT1205
         ' Each definition must split into at least 14 comma-separated parts. Fewer parts raise
         ' IndexOutOfRangeException, and a non-numeric value in parts 1 to 10 raises
         ' InvalidCastException. mudt項目Data must have room for index 34.
-        Dim intIndex As Integer
+        mudt項目Data(intI).mstrName = strData(0)
+        mudt項目Data(intI).mintLevel = CInt(strData(1))
+        mudt項目Data(intI).mintTag = CInt(strData(2))
 
-        intIndex = intI
-        mudt項目Data(intIndex).mstrName = strData(0)
-        mudt項目Data(intIndex).mintLevel = CInt(strData(1))
-        mudt項目Data(intIndex).mintTag = CInt(strData(2))
-
-        mudt項目Data(intIndex).mintLine = CInt(strData(3))
-        mudt項目Data(intIndex).mintPos1 = CInt(strData(4))
-        mudt項目Data(intIndex).mintPos2 = CInt(strData(5))
-        mudt項目Data(intIndex).mintPos3 = CInt(strData(6))
-        mudt項目Data(intIndex).mintPos4 = CInt(strData(7))
-        mudt項目Data(intIndex).mintIndex = CInt(strData(8))
-        mudt項目Data(intIndex).mintTabStop = CInt(strData(9))
-        mudt項目Data(intIndex).mintHome = CInt(strData(10))
+        mudt項目Data(intI).mintLine = CInt(strData(3))
+        mudt項目Data(intI).mintPos1 = CInt(strData(4))
+        mudt項目Data(intI).mintPos2 = CInt(strData(5))
+        mudt項目Data(intI).mintPos3 = CInt(strData(6))
+        mudt項目Data(intI).mintPos4 = CInt(strData(7))
+        mudt項目Data(intI).mintIndex = CInt(strData(8))
+        mudt項目Data(intI).mintTabStop = CInt(strData(9))
+        mudt項目Data(intI).mintHome = CInt(strData(10))
         ' Only the NewSet value loses its trailing spaces. The two memo values are kept exactly as
         ' written in the XML.
-        mudt項目Data(intIndex).mstrNewSet = strData(11).TrimEnd()
-        mudt項目Data(intIndex).mstrMemo1 = strData(12)
-        mudt項目Data(intIndex).mstrMemo2 = strData(13)
+        mudt項目Data(intI).mstrNewSet = strData(11).TrimEnd()
+        mudt項目Data(intI).mstrMemo1 = strData(12)
+        mudt項目Data(intI).mstrMemo2 = strData(13)
     End Sub
 #End Region
 

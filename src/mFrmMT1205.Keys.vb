@@ -826,7 +826,7 @@ Partial Public Class mFrmMT1205
     '**********************************************************************
     Private Sub txt部門_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt部門.LostFocus
 
-        Dim lng部門 As Integer
+        Dim int部門 As Integer
         Dim bln部門判定 As Boolean
 
         mconCONTROL = Me.ActiveControl
@@ -834,7 +834,7 @@ Partial Public Class mFrmMT1205
         '項目チェック
         If mblnChk_Cancel = True Or txt部門.NnsErrValue = True Then
 
-        ElseIf CStr(txt部門.Text) = Nothing Then
+        ElseIf txt部門.Text = Nothing Then
             '必須入力です
             txt部門.Focus()
             ' This error flag is what CntFP_cntFkey_Mouse checks before skipping the next checks.
@@ -842,7 +842,7 @@ Partial Public Class mFrmMT1205
 
         Else
             '入力された部門を取得
-            lng部門 = CInt(Mid(txt部門.Text, 1, 5))
+            int部門 = CInt(Mid(txt部門.Text, 1, 5))
 
             '部門オブジェクトにキーをセット
             ReDim gobjBumon.mudtBUMON(0)
@@ -850,7 +850,7 @@ Partial Public Class mFrmMT1205
             ' array that fnc部門_get reads.
             With gobjBumon
                 .mudtBUMON(0).mintKAISYA = gintIni会社
-                .mudtBUMON(0).mintCD = lng部門
+                .mudtBUMON(0).mintCD = int部門
             End With
 
             '部門マスタをリードする
@@ -858,9 +858,9 @@ Partial Public Class mFrmMT1205
             ' A found record fills the screen from the master. A missing one goes to the not-found
             ' path with the same code.
             If bln部門判定 = True Then
-                Call sub部門判定_Get(lng部門)
+                Call sub部門判定_Get(int部門)
             Else
-                Call sub部門判定_Noget(lng部門)
+                Call sub部門判定_Noget(int部門)
             End If
         End If
         ' The cancel flag is cleared on every exit, so one cancel covers only one departure.

@@ -145,48 +145,46 @@ Partial Public Class mFrmMT1205
         ' 部門内容表示
         With gobjBumon
             ' Only the first record of gobjBumon is shown.
-            Dim lngIndex As Integer = 0
-
-            txt漢字.Text = .mudtBUMON(lngIndex).mstrNM
-            txt仮名.Text = .mudtBUMON(lngIndex).mstrKANA
-            txt分類.Text = Format(.mudtBUMON(lngIndex).mintGRUP, "0000")
+            txt漢字.Text = .mudtBUMON(0).mstrNM
+            txt仮名.Text = .mudtBUMON(0).mstrKANA
+            txt分類.Text = Format(.mudtBUMON(0).mintGRUP, "0000")
 
             ' Each lookup reads the text box just filled above it, so it must follow that
             ' assignment. With ERR_OK True, an unknown code shows the not-registered label but
             ' does not hold focus.
             Call subBUNRI_Get(True)
 
-            txt部門区分１.Text = Format(.mudtBUMON(lngIndex).mintBKUBN1, "0")
-            txt部門区分２.Text = Format(.mudtBUMON(lngIndex).mintBKUBN2, "0")
-            txt在庫更新.Text = Format(.mudtBUMON(lngIndex).mintZKUBN, "0")
-            txtマイナス部門.Text = Format(.mudtBUMON(lngIndex).mintMKUBN, "0")
-            txt部門原価率.Text = Format(.mudtBUMON(lngIndex).mdecGENKARITU, "####0.00")
-            txt委託区分.Text = Format(.mudtBUMON(lngIndex).mintIKUBN, "0")
-            txt消化区分.Text = Format(.mudtBUMON(lngIndex).mintSYOKA, "0")
-            txt委託仕入先.Text = Format(.mudtBUMON(lngIndex).mintISIIRE, "000000")
+            txt部門区分１.Text = Format(.mudtBUMON(0).mintBKUBN1, "0")
+            txt部門区分２.Text = Format(.mudtBUMON(0).mintBKUBN2, "0")
+            txt在庫更新.Text = Format(.mudtBUMON(0).mintZKUBN, "0")
+            txtマイナス部門.Text = Format(.mudtBUMON(0).mintMKUBN, "0")
+            txt部門原価率.Text = Format(.mudtBUMON(0).mdecGENKARITU, "####0.00")
+            txt委託区分.Text = Format(.mudtBUMON(0).mintIKUBN, "0")
+            txt消化区分.Text = Format(.mudtBUMON(0).mintSYOKA, "0")
+            txt委託仕入先.Text = Format(.mudtBUMON(0).mintISIIRE, "000000")
 
             Call subSiire_Get(True)
 
-            txt顧客履歴.Text = Format(.mudtBUMON(lngIndex).mintKRRKI, "0")
-            txt顧客更新.Text = Format(.mudtBUMON(lngIndex).mintKYKF, "0")
-            txt顧客ポイント.Text = Format(.mudtBUMON(lngIndex).mintPBAISU, "00")
+            txt顧客履歴.Text = Format(.mudtBUMON(0).mintKRRKI, "0")
+            txt顧客更新.Text = Format(.mudtBUMON(0).mintKYKF, "0")
+            txt顧客ポイント.Text = Format(.mudtBUMON(0).mintPBAISU, "00")
 
             Call subPoint_Get(True)
 
-            txt税区分売上.Text = Format(.mudtBUMON(lngIndex).mintURITAX, "0")
-            txt税区分仕入.Text = Format(.mudtBUMON(lngIndex).mintSIRTAX, "0")
-            txt税番号.Text = Format(.mudtBUMON(lngIndex).mintTAXNO, "00")
-            txt税番号２.Text = Format(.mudtBUMON(lngIndex).mintTAXNO2, "00")
-            txt税番号３.Text = Format(.mudtBUMON(lngIndex).mintTAXNO_D, "00")
+            txt税区分売上.Text = Format(.mudtBUMON(0).mintURITAX, "0")
+            txt税区分仕入.Text = Format(.mudtBUMON(0).mintSIRTAX, "0")
+            txt税番号.Text = Format(.mudtBUMON(0).mintTAXNO, "00")
+            txt税番号２.Text = Format(.mudtBUMON(0).mintTAXNO2, "00")
+            txt税番号３.Text = Format(.mudtBUMON(0).mintTAXNO_D, "00")
 
             Call subTaxmf_Get(True)
-            txt売上値引率.Text = Format(.mudtBUMON(lngIndex).mDECNBRITU, "####0.00")
-            txt売上値引開始.Text = Format(.mudtBUMON(lngIndex).mintNBSDATE, "0000/00/00")
-            txt売上値引終了.Text = Format(.mudtBUMON(lngIndex).mintNBEDATE, "0000/00/00")
-            txt値引対象１.Text = Format(.mudtBUMON(lngIndex).mintNKUBN1, "0")
-            txt値引対象２.Text = Format(.mudtBUMON(lngIndex).mintNKUBN2, "0")
-            txtゾーン.Text = Format(.mudtBUMON(lngIndex).mintZONE, "000")
-            txt免税区分.Text = Format(.mudtBUMON(lngIndex).mintMENKUBN, "0")
+            txt売上値引率.Text = Format(.mudtBUMON(0).mDECNBRITU, "####0.00")
+            txt売上値引開始.Text = Format(.mudtBUMON(0).mintNBSDATE, "0000/00/00")
+            txt売上値引終了.Text = Format(.mudtBUMON(0).mintNBEDATE, "0000/00/00")
+            txt値引対象１.Text = Format(.mudtBUMON(0).mintNKUBN1, "0")
+            txt値引対象２.Text = Format(.mudtBUMON(0).mintNKUBN2, "0")
+            txtゾーン.Text = Format(.mudtBUMON(0).mintZONE, "000")
+            txt免税区分.Text = Format(.mudtBUMON(0).mintMENKUBN, "0")
             Call Sub免税区分名称_Get(CInt(txt免税区分.Text))
         End With
 
@@ -349,7 +347,7 @@ Partial Public Class mFrmMT1205
             txt仮名.Text = txt仮名.Text & strFurigana
             ' The reading is capped at 20 Shift_JIS bytes, trimmed one character at a time from
             ' the end. Full-width kana take two bytes each, so at most ten fit.
-            Do While System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(txt仮名.Text) > 20
+            Do While Shift_JIS.GetByteCount(txt仮名.Text) > 20
                 txt仮名.Text = Mid(txt仮名.Text, 1, Len(txt仮名.Text) - 1)
             Loop
         Else
