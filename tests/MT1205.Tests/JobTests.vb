@@ -35,7 +35,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job01_Start_SignsInAndLaysOutTheScreen_AndF1WritesTheSettingsBack()
+    Public Sub Start_SignsInAndLaysOutTheScreen_AndF1WritesTheSettingsBack()
         Dim objLayout As New List(Of Control)
         subMain(Sub(f)
                     Assert.Equal({"1", "1", "1", "山田 太郎"}, {f.CntHP.mcntHP_NAME(4), f.CntHP.mcntHP_NAME(6), f.CntHP.mcntHP_NAME(8), f.CntHP.mcntHP_NAME(9)})
@@ -58,14 +58,14 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job01_Start_EndsWhenTheDatabaseIsDown()
+    Public Sub Start_EndsWhenTheDatabaseIsDown()
         subAnswerMsg("OK")
         subMain(Nothing, Sub(s) s.Xml初期設定.Xmlオラクル = s.Xml初期設定.Xmlオラクル.Replace("Port=54321", "Port=1"))
         Assert.Equal({"データベースに接続できませんでした。強制終了いたします。"}, gMessages)
     End Sub
 
     <Fact>
-    Public Sub Job01_Start_EndsWhenTheSettingsFileIsMissing()
+    Public Sub Start_EndsWhenTheSettingsFileIsMissing()
         fncSettings()
         IO.File.Delete(IO.Path.Combine(gstrBin, "INI", "初期設定.xml"))
         subAnswerMsg("OK")
@@ -76,7 +76,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job02_Code_ShowsTheDepartmentInChange_OrANewEntry()
+    Public Sub Code_ShowsTheDepartmentInChange_OrANewEntry()
         subMain(Sub(f)
                     subType("20")
                     subKey(Keys.Enter)
@@ -94,7 +94,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job02_Code_MistakesAreRefused()
+    Public Sub Code_MistakesAreRefused()
         subAnswerMsg("OK")
         subAnswerMsg("OK")
         subMain(Sub(f)
@@ -117,7 +117,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job03_ModeKeys_SetColourAndLabel()
+    Public Sub ModeKeys_SetColourAndLabel()
         subMain(Sub(f)
                     For Each mode In {(Keys.F6, ModMT1205_Main.gcolB新規, "[ 新規処理 ]"), (Keys.F7, ModMT1205_Main.gcolB変更, "[ 変更処理 ]"),
                                       (Keys.F8, ModMT1205_Main.gcolB削除, "[ 削除処理 ]"), (Keys.F5, ModMT1205_Main.gcolBフリー, "")}
@@ -129,7 +129,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job04_F12_RegistersANewDepartment()
+    Public Sub F12_RegistersANewDepartment()
         subAnswerMsg("Yes")
         subMain(Sub(f)
                     subKey(Keys.F6)
@@ -147,7 +147,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job04_F12_WithoutConfirmation_SavesABlankMinusDepartmentAs0()
+    Public Sub F12_WithoutConfirmation_SavesABlankMinusDepartmentAs0()
         subMain(Sub(f)
                     subType("966")
                     subKey(Keys.Enter)
@@ -161,7 +161,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job05_F12_SavesAChange()
+    Public Sub F12_SavesAChange()
         subCopy(962)
         subAnswerMsg("Yes")
         subMain(Sub(f)
@@ -176,7 +176,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job05_F12_AnsweredNo_LeavesTheTableAsItWas()
+    Public Sub F12_AnsweredNo_LeavesTheTableAsItWas()
         subAnswerMsg("No")
         subMain(Sub(f)
                     subType("10")
@@ -190,7 +190,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job06_F12_DeletesTheDepartment()
+    Public Sub F12_DeletesTheDepartment()
         subCopy(963)
         subAnswerMsg("Yes")
         subMain(Sub(f)
@@ -204,7 +204,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job07_F3_ClearsTheScreen()
+    Public Sub F3_ClearsTheScreen()
         subMain(Sub(f)
                     subType("10")
                     subKey(Keys.Enter)
@@ -215,7 +215,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job07_F3_FromTheClassification_ClearsTheScreen()
+    Public Sub F3_FromTheClassification_ClearsTheScreen()
         subMain(Sub(f)
                     subType("10")
                     subKey(Keys.Enter)
@@ -230,7 +230,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job08_FieldCheck_RefusesAValueOutOfRange_AndF12MovesOn()
+    Public Sub FieldCheck_RefusesAValueOutOfRange_AndF12MovesOn()
         subMain(Sub(f)
                     subType("10")
                     subKey(Keys.Enter)
@@ -247,7 +247,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job09_LeavingAField_ShowsItsName()
+    Public Sub LeavingAField_ShowsItsName()
         subMain(Sub(f)
                     subType("10")
                     subKey(Keys.Enter)
@@ -272,7 +272,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job10_HomeAndF11_LookUpTheMaster()
+    Public Sub HomeAndF11_LookUpTheMaster()
         subAnswerForm(Of frmMASTER_GET.mfrmMASTER_GET)(Sub(g) subPick(g, "20"))
         subAnswerForm(Of frmMASTER_GET.mfrmMASTER_GET)(Sub(g) subPick(g, "3"))
         subMain(Sub(f)
@@ -285,7 +285,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job10_WithSearch1_TheCodesLookUpIsTheDepartmentList()
+    Public Sub WithSearch1_TheCodesLookUpIsTheDepartmentList()
         subAnswerForm(Of frmBUMON_Out.mFrmBUMON_OUT)(Sub(g) subPick(g, "20"))
         subMain(Sub(f)
                     subKey(Keys.F11)
@@ -294,8 +294,8 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job11_F9_WritesTheDepartmentList()
-        Dim strPath As String = IO.Path.Combine(gstrBin, "job11.csv")
+    Public Sub F9_WritesTheDepartmentList()
+        Dim strPath As String = IO.Path.Combine(gstrBin, "bumon_list.csv")
         IO.File.Delete(strPath)
         subAnswerForm(Of frmBUMON_Out.mFrmBUMON_OUT)(Sub(g)
                                                          g.Controls.OfType(Of Panel).Single(Function(p) p.Dock = DockStyle.Bottom).Controls.OfType(Of TextBox).Single().Focus()
@@ -320,7 +320,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job12_ShiftF1_ChangesTheStaffWithThePassword()
+    Public Sub ShiftF1_ChangesTheStaffWithThePassword()
         subStaff2("1234")
         subMain(Sub(f)
                     subKey(Keys.ShiftKey, Keys.F1)
@@ -334,7 +334,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job12_ShiftF1_RefusesAWrongPassword()
+    Public Sub ShiftF1_RefusesAWrongPassword()
         subStaff2("1111")
         subAnswerMsg("OK")
         subAnswerForm(Of frmMASTER_GET.mfrmMASTER_GET)(Sub(g) subKey(Keys.Escape))
@@ -347,7 +347,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job13_ShiftF5_OpensTheSettingsScreenWithTheSupervisorPassword()
+    Public Sub ShiftF5_OpensTheSettingsScreenWithTheSupervisorPassword()
         Dim blnShown As Boolean
         subAnswerForm(Of cls共通.mFrmPassWord)(Sub(p)
                                                   subType("9999")
@@ -371,7 +371,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job14_TypingTheName_FillsTheReading()
+    Public Sub TypingTheName_FillsTheReading()
         subMain(Sub(f)
                     subKey(Keys.F6)
                     subType("964")
@@ -383,7 +383,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Job15_Keys_MoveBetweenFields_AndShiftShowsTheSecondRow()
+    Public Sub Keys_MoveBetweenFields_AndShiftShowsTheSecondRow()
         subMain(Sub(f)
                     subType("10")
                     subKey(Keys.Enter)
